@@ -239,7 +239,6 @@ Partial Class Form1
         Me.TabControl1.SelectedIndex = 0
         Me.TabControl1.Size = New System.Drawing.Size(527, 406)
         Me.TabControl1.TabIndex = 6
-        Me.TabControl1.Visible = False
         '
         'TabPage1
         '
@@ -263,6 +262,7 @@ Partial Class Form1
         Me.FastColoredTextBox1.CharHeight = 14
         Me.FastColoredTextBox1.CharWidth = 8
         Me.FastColoredTextBox1.CommentPrefix = Nothing
+        Me.FastColoredTextBox1.ContextMenuStrip = Me.ContextMenuStrip1
         Me.FastColoredTextBox1.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.FastColoredTextBox1.DisabledColor = System.Drawing.Color.FromArgb(CType(CType(100, Byte), Integer), CType(CType(180, Byte), Integer), CType(CType(180, Byte), Integer), CType(CType(180, Byte), Integer))
         Me.FastColoredTextBox1.IsReplaceMode = False

@@ -363,7 +363,7 @@ Public Class Form1
 
 
     End Sub
-    Private Sub NuevaHojaDeEstilosCSSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NuevaHojaDeEstilosCSSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeToolStripMenuItem.Click
 
         Form2.Show()
 
@@ -393,9 +393,6 @@ Public Class Form1
 
         Text = "Creative web design - " & ToolStripTextBox2.Text
         RichTextBox2.Text = FastColoredTextBox1.Text
-        ' This replaces the title set two lines above, so the form starts with just the document
-        ' name until ToolStripTextBox2 changes.
-        Text = ToolStripTextBox2.Text
         welcome.Show()
      
     End Sub

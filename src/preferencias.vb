@@ -1,0 +1,6 @@
+''' <summary>
+''' The preferences window (Configuraciones); its title and label are built in InitializeComponent.
+''' </summary>
+Public Class preferencias
+
+End Class

@@ -1,0 +1,59 @@
+' Stand-in for the FastColoredTextBox control (package FCTB, not served here): a plain
+' multiline text editor built on TextBox, with only the members that Dorvevan sets and calls.
+' It does no syntax colouring; the colour, bracket and language settings are only kept.
+Namespace Global.FastColoredTextBoxNS
+
+    Public Enum Language
+        CSharp
+        HTML
+    End Enum
+
+    Public Class TextChangedEventArgs
+        Inherits EventArgs
+    End Class
+
+    Public Class FastColoredTextBox
+        Inherits TextBox
+        Implements System.ComponentModel.ISupportInitialize
+
+        ''' <summary>Raised on every change of the text.</summary>
+        Public Shadows Event TextChanged As EventHandler(Of TextChangedEventArgs)
+
+        Public Property AutoScrollMinSize As Size
+        Public Property AutoValidate As AutoValidate
+        Public Property BackBrush As Brush
+        Public Property BookmarkColor As Color
+        Public Property CharHeight As Integer
+        Public Property CharWidth As Integer
+        Public Property CommentPrefix As String
+        Public Property DisabledColor As Color
+        Public Property IsReplaceMode As Boolean
+        Public Property Language As Language
+        Public Property LeftBracket As Char
+        Public Property LeftBracket2 As Char
+        Public Property RightBracket As Char
+        Public Property RightBracket2 As Char
+        Public Property Paddings As Padding
+        Public Property SelectionColor As Color
+        Public Property Zoom As Integer = 100
+
+        Public Sub New()
+            Multiline = True
+            AcceptsTab = True
+            WordWrap = False
+            ScrollBars = ScrollBars.Both
+            Font = New Font(FontFamily.GenericMonospace, 9.75!)
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            RaiseEvent TextChanged(Me, New TextChangedEventArgs())
+        End Sub
+
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
+    End Class
+End Namespace
