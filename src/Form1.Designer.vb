@@ -621,8 +621,10 @@ Partial Class Form1
         Me.TreeView1.Location = New System.Drawing.Point(0, -3)
         Me.TreeView1.Name = "TreeView1"
         TreeNode1.Name = "Nodo1"
+        TreeNode1.Tag = "BODY"
         TreeNode1.Text = "<body>"
         TreeNode2.Name = "Nodo0"
+        TreeNode2.Tag = "DOC"
         TreeNode2.Text = "Document"
         Me.TreeView1.Nodes.AddRange(New System.Windows.Forms.TreeNode() {TreeNode2})
         Me.TreeView1.SelectedImageIndex = 0

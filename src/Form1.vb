@@ -42,6 +42,8 @@ Public Class Form1
         TreeView1.Cursor = Cursors.WaitCursor
         ' Paired with EndUpdate so the tree redraws once instead of once per node.
         TreeView1.BeginUpdate()
+        ' Rebuild the outline: drop the nodes of the previous document
+        TreeView1.Nodes(0).Nodes(0).Nodes.Clear()
         ' Loop through extracting each root element
         For Each tRoot In WebBrowser1.Document.Body.Children
 
@@ -55,6 +57,8 @@ Public Class Form1
                     ' is never reset, so each reload keeps counting from where the last one
                     ' stopped.
                     tRoot.SetAttribute("ID", "de" & elID)
+                    ' increment
+                    elID += 1
 
                 End If
 
@@ -73,8 +77,6 @@ Public Class Form1
                 TreeView1.Nodes(0).Nodes(0).Nodes.Add(TNode)
 
             End If
-            ' increment
-            elID += 1
         Next
 
         TreeView1.ExpandAll()
@@ -92,6 +94,8 @@ Public Class Form1
             ' Check that the element has an id attribute.  Add one if none exists.
             If IsNothing(Ele.Id) Then
                 Ele.SetAttribute("ID", "de" & elID)
+                ' increment
+                elID += 1
             End If
             eNode = New TreeNode
             eNode.Text = "<" & Ele.TagName & ">"
@@ -105,8 +109,6 @@ Public Class Form1
 
             ' Add to parent nodes collection
             oNode.Nodes.Add(eNode)
-            ' increment
-            elID += 1
         Next
 
     End Sub
@@ -176,7 +178,7 @@ Public Class Form1
         End Select
 
     End Function
-    Private Sub tvDoc_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
+    Private Sub tvDoc_NodeMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
 
         ' When a node is clicked!
         Dim eEl As HtmlElement
@@ -226,8 +228,8 @@ Public Class Form1
         Dim oNode As TreeNode
         Try
 
-            ' GetElementFromPoint expects the same client coordinates that MousePosition reports.
-            oP = New Point(e.MousePosition.X, e.MousePosition.Y)
+            ' GetElementFromPoint expects client coordinates, which ClientMousePosition reports.
+            oP = New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y)
             oEl = sDoc.GetElementFromPoint(oP)
             PropertyGrid1.SelectedObject = oEl
             ' Select the tree node
@@ -424,7 +426,7 @@ Public Class Form1
 
         ' Contains is an exact, case-sensitive match, so these strings must match the browser's
         ' wording letter for letter.
-        If WebBrowser1.DocumentText.Contains("Navegación cacelada") Then
+        If WebBrowser1.DocumentText.Contains("Navegación cancelada") Then
 
             Me.WebBrowser1.DocumentText = Me.RichTextBox4.Text
 
