@@ -42,6 +42,8 @@ Namespace Global.FastColoredTextBoxNS
             AcceptsTab = True
             WordWrap = False
             ScrollBars = ScrollBars.Both
+            ' No TextBox menu of its own: a right click shows only the ContextMenuStrip set on it.
+            ContextMenu = Nothing
             Font = New Font(FontFamily.GenericMonospace, 9.75!)
         End Sub
 
@@ -49,6 +51,22 @@ Namespace Global.FastColoredTextBoxNS
             MyBase.OnTextChanged(e)
             RaiseEvent TextChanged(Me, New TextChangedEventArgs())
         End Sub
+
+        ''' <summary>
+        ''' Mono registers no shortcut keys for the items of a ContextMenuStrip that were set while
+        ''' its layout was suspended (as the designer does), so the editor hands them on itself.
+        ''' </summary>
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
+            If ContextMenuStrip IsNot Nothing Then
+                For Each item As ToolStripMenuItem In ContextMenuStrip.Items.OfType(Of ToolStripMenuItem)()
+                    If item.Enabled AndAlso item.ShortcutKeys = keyData Then
+                        item.PerformClick()
+                        Return True
+                    End If
+                Next
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
 
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
