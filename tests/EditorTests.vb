@@ -116,6 +116,7 @@ Public Class EditorTests
     Public Sub EditorMenuOnRightClickAndItsShortcutsActOnTheHtmlEditor()
         Dim f = OpenMain()
         f.ToolStripButton2.PerformClick()
+        f.FastColoredTextBox1.Text = "<p>uno</p>" & vbCrLf
         Pump(200)
         Xdo(At(f.FastColoredTextBox1, 40, 200) & " click 3")
         Assert.True(WaitUntil(Function() f.ContextMenuStrip1.Visible))

@@ -68,6 +68,11 @@ Namespace Global.FastColoredTextBoxNS
             Return MyBase.ProcessCmdKey(msg, keyData)
         End Function
 
+        ''' <summary>Mono's SelectAll selects nothing while the caret stands after a closing line break.</summary>
+        Public Shadows Sub SelectAll()
+            [Select](0, TextLength)
+        End Sub
+
         Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
         End Sub
 
