@@ -276,8 +276,7 @@ Public Class Doc
     End Function
 
     Public Sub Write(text As String) Implements IDocument.Write
-        Parse(text)
-        Engine.Announce()
+        Engine.Render(text)
     End Sub
 
     Public Function InvokeScript(script As String) As String Implements IDocument.InvokeScript
@@ -349,8 +348,7 @@ Public Class Elem
         End Get
         Set(value As String)
             If N.ParentNode Is D.N Then
-                D.Parse(value)
-                D.Engine.Announce()
+                D.Write(value)
             ElseIf N.ParentNode IsNot Nothing Then
                 N.ParentNode.ReplaceChild(HtmlNode.CreateNode(value), N)
             End If
