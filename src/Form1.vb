@@ -271,13 +271,14 @@ Public Class Form1
             A.Title = "Abrir Archivo"
             A.ShowDialog(Me)
             Try
-                ' OpenFile throws when the dialog was cancelled, and the empty Catch then leaves
-                ' the editor text unchanged.
+                ' OpenFile throws when the dialog was cancelled (no file name), which leaves the
+                ' editor text unchanged; any other failure to read the file is reported.
                 A.OpenFile().Close()
                 Dim Stream As StreamReader = File.OpenText(A.FileName)
                 FastColoredTextBox1.Text = Stream.ReadToEnd
                 Stream.Close()
             Catch ex As Exception
+                If A.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical, A.Title)
             End Try
         End If
         If TabPage2.Focus Then
@@ -294,6 +295,7 @@ Public Class Form1
                 FastColoredTextBox2.Text = Stream.ReadToEnd
                 Stream.Close()
             Catch ex As Exception
+                If A.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical, A.Title)
             End Try
         End If
     End Sub
@@ -304,7 +306,7 @@ Public Class Form1
 
     Private Sub NuevaHojaDeEstiloCSSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim A As New OpenFileDialog
-        A.Filter = "Style Sheets [*.css*]|*.html*|all files(*.*)|*.*"
+        A.Filter = "Style Sheets [*.css*]|*.css*|all files(*.*)|*.*"
 
         A.CheckPathExists = True
         A.Title = "Abrir Archivo"
@@ -312,9 +314,10 @@ Public Class Form1
         Try
             A.OpenFile().Close()
             Dim Stream As StreamReader = File.OpenText(A.FileName)
-            FastColoredTextBox1.Text = Stream.ReadToEnd
+            FastColoredTextBox2.Text = Stream.ReadToEnd
             Stream.Close()
         Catch ex As Exception
+            If A.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical, A.Title)
         End Try
     End Sub
 
@@ -334,14 +337,15 @@ Public Class Form1
 
             Try
                 ' CreateText overwrites an existing file and writes UTF-8. A cancelled dialog
-                ' makes it throw, which the empty Catch swallows.
-                Dim sr As StreamWriter = File.CreateText(A.FileName)
-                sr.Write(FastColoredTextBox1.Text)
-                sr.Flush()
-                sr.Close()
+                ' leaves no file name and makes it throw, which writes nothing; any other failure
+                ' is reported. Using closes the file also when writing fails.
+                Using sr As StreamWriter = File.CreateText(A.FileName)
+                    sr.Write(FastColoredTextBox1.Text)
+                    sr.Flush()
+                End Using
 
             Catch ex As Exception
-
+                If A.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical, A.Title)
             End Try
         End If
         If TabPage2.Focus Then
@@ -353,13 +357,13 @@ Public Class Form1
             A.ShowDialog(Me)
 
             Try
-                Dim sr As StreamWriter = File.CreateText(A.FileName)
-                sr.Write(FastColoredTextBox2.Text)
-                sr.Flush()
-                sr.Close()
+                Using sr As StreamWriter = File.CreateText(A.FileName)
+                    sr.Write(FastColoredTextBox2.Text)
+                    sr.Flush()
+                End Using
 
             Catch ex As Exception
-
+                If A.FileName <> "" Then MsgBox(ex.Message, MsgBoxStyle.Critical, A.Title)
             End Try
         End If
 
@@ -489,7 +493,7 @@ Public Class Form1
         End If
 
         If TabControl1.Alignment = TabAlignment.Left Or TabControl1.Alignment = TabAlignment.Right Then
-            Dim angle As Single = 100
+            Dim angle As Single = 90
             If TabControl1.Alignment = TabAlignment.Left Then angle = 270
             Dim p As New PointF(r.Left + (r.Width \ 2), r.Top + (r.Height \ 3))
             e.Graphics.TranslateTransform(p.X, p.Y)
@@ -527,6 +531,9 @@ Public Class Form1
         e.Graphics.ResetTransform()
         br.Dispose()
         br2.Dispose()
+        f.Dispose()
+        sf.Dispose()
+        s.Dispose()
 
     End Sub
 

@@ -35,16 +35,22 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub SaveAsWritesTheSelectedTabsEditorAndCancelWritesNothing()
+    Public Sub SaveAsWritesTheSelectedTabsEditorCancelWritesNothingAndAFailureIsReported()
         Dim f = OpenMain()
         Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())).FullName
         f.FastColoredTextBox1.Text = "<p>guardado</p>"
         AnswerDialog("Guardar Como", Path.Combine(dir, "pagina.html"))
         f.GuardarComoToolStripMenuItem.PerformClick()
         Assert.Equal("<p>guardado</p>", File.ReadAllText(Path.Combine(dir, "pagina.html")))
+        Dim warned = AnswerMessage("Guardar Como")
         AnswerDialog("Guardar Como", Nothing)
         f.GuardarComoToolStripMenuItem.PerformClick()
         Assert.Single(Directory.GetFiles(dir))
+        Assert.False(warned())
+        ' /sys takes no new files, not even from root.
+        AnswerDialog("Guardar Como", "/sys/pagina.html")
+        f.GuardarComoToolStripMenuItem.PerformClick()
+        Assert.True(warned())
 
         f.TabControl1.SelectedTab = f.TabPage2
         Pump(200)

@@ -65,6 +65,21 @@ Module Ui
         t.Start()
     End Sub
 
+    ''' <summary>Accepts the next message box titled title; the result tells whether one came.</summary>
+    Function AnswerMessage(ByVal title As String) As Func(Of Boolean)
+        Dim answered = False
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim box = Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(Function(x) x.Text = title AndAlso x.Visible AndAlso Not All(Of ComboBox)(x).Any())
+                               If box Is Nothing Then Return
+                               t.Stop()
+                               answered = True
+                               All(Of Button)(box).First(Function(b) b.Text = "OK").PerformClick()
+                           End Sub
+        t.Start()
+        Return Function() answered
+    End Function
+
     ''' <summary>Runs xdotool with args while the message loop keeps running; returns its output.</summary>
     Function Xdo(ByVal args As String) As String
         Dim p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
