@@ -369,7 +369,7 @@ Public Class Form1
 
 
     End Sub
-    Private Sub NuevaHojaDeEstilosCSSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeToolStripMenuItem.Click
+    Private Sub AcercaDeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcercaDeToolStripMenuItem.Click
 
         Form2.Show()
 
@@ -471,7 +471,6 @@ Public Class Form1
     End Sub
 
     Private Sub TabControl1_DrawItem(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles TabControl1.DrawItem
-        Dim tp As TabPage = TabControl1.TabPages(e.Index)
         Dim tr As RectangleF
         Dim r As Rectangle = TabControl1.GetTabRect(e.Index)
         Dim br As New SolidBrush(Color.Black)
