@@ -1,4 +1,4 @@
-''' <summary>The editor's jobs (J2-J8, J13-J17, J19, J20) through Form1 as the program joins it.</summary>
+''' <summary>The editor's jobs through Form1 as the program joins it.</summary>
 Public Class EditorTests
 
     <Fact>

@@ -1,4 +1,4 @@
-''' <summary>The preview's jobs (J9-J12): outline, tree click, preview click and the error page fallback.</summary>
+''' <summary>The preview's jobs: outline, tree click, preview click and the error page fallback.</summary>
 Public Class PreviewTests
 
     Private Const Page As String = "<html><head><title>Prueba</title></head><body><h1>suelto</h1>" &

@@ -1,4 +1,4 @@
-''' <summary>J1 and J18: the program started as a user starts it, on this display.</summary>
+''' <summary>The program started as a user starts it, on this display.</summary>
 Public Class StartTests
 
     Private Shared Function Windows(ByVal name As String) As String()
