@@ -229,7 +229,7 @@ Public Class Form1
         Try
 
             ' GetElementFromPoint expects client coordinates, which ClientMousePosition reports.
-            oP = New Point(e.ClientMousePosition.X, e.ClientMousePosition.Y)
+            oP = e.ClientMousePosition
             oEl = sDoc.GetElementFromPoint(oP)
             PropertyGrid1.SelectedObject = oEl
             ' Select the tree node
