@@ -47,36 +47,40 @@ Module Ui
         Return found
     End Function
 
-    ''' <summary>Answers the next file dialog titled title: types path and accepts, or cancels when path is Nothing.</summary>
-    Sub AnswerDialog(ByVal title As String, ByVal path As String)
+    ''' <summary>Hands the next visible form titled title that fits to answer: a timer polls, as it keeps ticking inside modal loops.</summary>
+    Private Sub WhenShown(ByVal title As String, ByVal fits As Func(Of Form, Boolean), ByVal answer As Action(Of Form))
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               Dim dlg = Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(Function(x) x.Text = title AndAlso x.Visible)
-                               If dlg Is Nothing Then Return
+                               Dim shown = Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(Function(x) x.Text = title AndAlso x.Visible AndAlso fits(x))
+                               If shown Is Nothing Then Return
                                t.Stop()
-                               Dim buttons = All(Of Button)(dlg)
-                               If path Is Nothing Then
-                                   buttons.First(Function(b) b.Text = "Cancel").PerformClick()
-                               Else
-                                   All(Of ComboBox)(dlg).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
-                                   buttons.First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
-                               End If
+                               answer(shown)
                            End Sub
         t.Start()
+    End Sub
+
+    ''' <summary>Answers the next file dialog titled title: types path and accepts, or cancels when path is Nothing.</summary>
+    Sub AnswerDialog(ByVal title As String, ByVal path As String)
+        WhenShown(title, Function(x) True,
+                  Sub(dlg)
+                      Dim buttons = All(Of Button)(dlg)
+                      If path Is Nothing Then
+                          buttons.First(Function(b) b.Text = "Cancel").PerformClick()
+                      Else
+                          All(Of ComboBox)(dlg).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = path
+                          buttons.First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+                      End If
+                  End Sub)
     End Sub
 
     ''' <summary>Accepts the next message box titled title; the result tells whether one came.</summary>
     Function AnswerMessage(ByVal title As String) As Func(Of Boolean)
         Dim answered = False
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim box = Application.OpenForms.Cast(Of Form)().ToList().FirstOrDefault(Function(x) x.Text = title AndAlso x.Visible AndAlso Not All(Of ComboBox)(x).Any())
-                               If box Is Nothing Then Return
-                               t.Stop()
-                               answered = True
-                               All(Of Button)(box).First(Function(b) b.Text = "OK").PerformClick()
-                           End Sub
-        t.Start()
+        WhenShown(title, Function(x) Not All(Of ComboBox)(x).Any(),
+                  Sub(box)
+                      answered = True
+                      All(Of Button)(box).First(Function(b) b.Text = "OK").PerformClick()
+                  End Sub)
         Return Function() answered
     End Function
 
